@@ -31,7 +31,7 @@ Module modDiceModule
     Public Function GetDieImage(ByVal dieValue As Integer, _
         Optional ByVal baseImageName As String = "die") As Image
 
-        Dim dieImage As Image = Image.FromFile(Directory.GetCurrentDirectory() & "\Images\" & baseImageName & dieValue & ".png")
+        Dim dieImage As Image = Image.FromFile(Path.Combine(Directory.GetCurrentDirectory(), "Images", baseImageName & dieValue & ".png"))
         Return dieImage
 
     End Function

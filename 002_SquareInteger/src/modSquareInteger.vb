@@ -7,6 +7,7 @@ Module modSquareInteger
 		For intCount = 1 To 10
 			Console.WriteLine(intCount & vbTab & Square(intCount))
 		Next
+		Console.ReadLine()
 	End Sub
 
 	Public Function Square(ByVal y As Integer) As Integer
