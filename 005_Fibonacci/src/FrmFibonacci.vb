@@ -13,8 +13,11 @@ Public Class FrmFibonacci
 	   ByVal e As System.EventArgs) Handles cmdCalculate.Click
 		Dim number As Integer
 
-		' convert input string to integer
-		number = Convert.ToInt32(txtInputBox.Text)
+		' convert input string to integer; Fibonacci has a value only from zero up
+		If Not Integer.TryParse(txtInputBox.Text, number) OrElse number < 0 Then
+			lblResult.Text = "Enter an integer of 0 or more"
+			Return
+		End If
 
 		' call recursive Fibonacci function
 		lblResult.Text = "Fibonacci Value is " & Fibonacci(number)

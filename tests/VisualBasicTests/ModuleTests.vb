@@ -39,6 +39,12 @@ Public Class ModuleTests
             Assert.Equal("Fibonacci Value is 6765", form.lblResult.Text)
             Assert.Equal(0, form.Fibonacci(0))
             Assert.Equal(1, form.Fibonacci(1))
+
+            For Each badInput As String In {"", "-5"}
+                form.txtInputBox.Text = badInput
+                form.cmdCalculate.PerformClick()
+                Assert.Equal("Enter an integer of 0 or more", form.lblResult.Text)
+            Next
         End Using
     End Sub
 
