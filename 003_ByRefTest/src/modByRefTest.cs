@@ -3,7 +3,7 @@ namespace ByRefTest
     /// <summary>
     /// Squares its argument, once on a copy and once on the caller's own variable.
     /// </summary>
-    internal sealed class modByRefTest
+    internal sealed partial class modByRefTest
     {
         public static void SquareByValue(int number)
         {

@@ -13,7 +13,7 @@ public class ProgramTests
         var standardOutput = Console.Out;
         Console.SetOut(output);
         Console.SetIn(new StringReader("\n"));
-        ByRefTest._Deleted.Main();
+        ByRefTest.modByRefTest.Main();
         Console.SetOut(standardOutput);
 
         Assert.Contains("After returning from SquareByValue, number1 is 2", output.ToString());

@@ -2,14 +2,15 @@ using System;
 
 namespace ByRefTest
 {
-    /// <summary>
-    /// Entry point class for the demo; each block starts from 2 so the three printed results can be
-    /// compared directly.
-    /// </summary>
-    internal sealed class @_Deleted
+    internal sealed partial class modByRefTest
     {
-[STAThread]
-public static void Main()  {
+        /// <summary>
+        /// Entry point of the demo; each block starts from 2 so the three printed results can be
+        /// compared directly.
+        /// </summary>
+        [STAThread]
+        public static void Main()
+        {
             int number1 = 2;
             Console.WriteLine("Passing a value-type argument by value:");
             Console.WriteLine("Before calling SquareByValue, number1 is {0}", number1);
