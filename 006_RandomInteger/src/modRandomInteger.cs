@@ -14,14 +14,14 @@ namespace RandomInteger
 		{
 			// Random with default seed; created once so all twenty rolls come from one sequence
 			// instead of repeating values from reseeding.
-			Random object_Renamed = new Random();
+			Random randomObject = new Random();
 			string strMessage = "";
 			int intLoopIndex = 1;
 			
 			do
 			{
 				//Generates a random number from 1 to 6
-				int RandomNumber = object_Renamed.Next(1, 7);
+				int RandomNumber = randomObject.Next(1, 7);
 				strMessage = strMessage + RandomNumber.ToString() + " ";
 				
 				// Every fifth number ends a row, giving four rows of five; each row keeps a
