@@ -31,8 +31,7 @@ Module modDiceModule
     Public Function GetDieImage(ByVal dieValue As Integer, _
         Optional ByVal baseImageName As String = "die") As Image
 
-        Dim dieImage As Image = Image.FromFile(Path.Combine(Directory.GetCurrentDirectory(), "Images", baseImageName & dieValue & ".png"))
-        Return dieImage
+        Return Image.FromFile(Path.Combine(Directory.GetCurrentDirectory(), "Images", baseImageName & dieValue & ".png"))
 
     End Function
 
